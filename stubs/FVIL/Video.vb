@@ -181,14 +181,21 @@ Namespace FVIL.Video
             Loop
         End Sub
 
-        ''' <summary>Fills the next ring image of each channel that FBufConfigNum selects.</summary>
+        ''' <summary>
+        ''' Fills the next ring image of each channel that FBufConfigNum selects. With the memory
+        ''' unlocked the frame is counted but written nowhere.
+        ''' </summary>
         Private Sub CaptureFrame()
             Dim config As CFviFBufConfigNum = m_video.FBufConfigNum
-            Dim index As Integer = CInt(m_captureNo.TotalFrameCount Mod CUInt(m_ringSize))
-            If config.ChannelGray0 Then TakeFrame(Gray0Images(index), m_video.VideoOffsetCH0, -1)
-            If config.ChannelGray1 Then TakeFrame(Gray1Images(index), m_video.VideoOffsetCH1, -1)
-            If config.ChannelBin0 Then TakeFrame(Bin0Images(index), m_video.VideoOffsetCH0, m_video.BinarizeCH0.Threshold)
-            If config.ChannelBin1 Then TakeFrame(Bin1Images(index), m_video.VideoOffsetCH1, m_video.BinarizeCH1.Threshold)
+            Dim ringSize As Integer = m_ringSize
+            Dim index As Integer = 0
+            If ringSize > 0 Then
+                index = CInt(m_captureNo.TotalFrameCount Mod CUInt(ringSize))
+                If config.ChannelGray0 Then TakeFrame(Gray0Images(index), m_video.VideoOffsetCH0, -1)
+                If config.ChannelGray1 Then TakeFrame(Gray1Images(index), m_video.VideoOffsetCH1, -1)
+                If config.ChannelBin0 Then TakeFrame(Bin0Images(index), m_video.VideoOffsetCH0, m_video.BinarizeCH0.Threshold)
+                If config.ChannelBin1 Then TakeFrame(Bin1Images(index), m_video.VideoOffsetCH1, m_video.BinarizeCH1.Threshold)
+            End If
             SyncLock m_sync
                 m_frameNo += 1
                 m_captureNo.TotalFrameCount += 1UI

@@ -35,4 +35,18 @@ Public Class IniFileTests
             Assert.False(window.Form.IsDisposed)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ReloadingStopsARunAndUnlocksTheMemory()
+        Using window As MainWindow = MainWindow.Grabbed("CheckBoxCH0Gray")
+            window.StartContinue("0")
+
+            window.LoadIni(MainWindow.SampleIni)
+
+            Assert.False(window.IsRunning())
+            Assert.False(window.Board.ContinuousGrab.IsMemoryLocked)
+            Assert.True(window.Board.IsOpen)
+            Assert.Empty(window.Unanswered)
+        End Using
+    End Sub
 End Class

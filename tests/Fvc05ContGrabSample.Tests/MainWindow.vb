@@ -114,6 +114,39 @@ Public Class MainWindow
         Return bmp
     End Function
 
+    ''' <summary>A window with the sample ini loaded, these channels checked, and Grab One pressed.</summary>
+    Public Shared Function Grabbed(ByVal ParamArray channels As String()) As MainWindow
+        Dim window As New MainWindow()
+        window.LoadIni(SampleIni)
+        window.Check(channels)
+        window.Click("ButtonGrabOne")
+        Return window
+    End Function
+
+    ''' <summary>Starts Grab Continue with this capture number and waits for its first frames.</summary>
+    Public Sub StartContinue(ByVal captureNumber As String)
+        Find(Of TextBox)("TextBoxCaptureNumber").Text = captureNumber
+        Click("ButtonGrabContinue")
+        WaitUntil(Function() Board.ContinuousGrab.QueryCaptureNo().TotalFrameCount > 2)
+    End Sub
+
+    Public Function IsRunning() As Boolean
+        Return Find(Of Button)("ButtonGrabContinue").Text = "Stop"
+    End Function
+
+    ''' <summary>The red level of every pixel that a view paints.</summary>
+    Public Function Levels(ByVal view As String) As Integer(,)
+        Using bmp As Bitmap = Paint(view)
+            Dim result(bmp.Width - 1, bmp.Height - 1) As Integer
+            For y As Integer = 0 To bmp.Height - 1
+                For x As Integer = 0 To bmp.Width - 1
+                    result(x, y) = bmp.GetPixel(x, y).R
+                Next
+            Next
+            Return result
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         m_timer.Dispose()
         If Not Form.IsDisposed Then
