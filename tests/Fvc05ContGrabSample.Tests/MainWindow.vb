@@ -81,6 +81,13 @@ Public Class MainWindow
         Find(Of NumericUpDown)(name).Value = value
     End Sub
 
+    ''' <summary>Answers a file dialog as a user does: the path typed as its file name, then its button.</summary>
+    Public Shared Sub ChooseFile(ByVal dialog As Form, ByVal path As String)
+        Dim fileDialog As Object = dialog.GetType().GetField("owner", ANY_MEMBER).GetValue(dialog)
+        CType(GetType(FileDialog).GetField("fileNameComboBox", ANY_MEMBER).GetValue(fileDialog), ComboBox).Text = path
+        CType(GetType(FileDialog).GetField("openSaveButton", ANY_MEMBER).GetValue(fileDialog), Button).PerformClick()
+    End Sub
+
     ''' <summary>"ReLoad Ini File", answering Form_BROWSEINI with the path.</summary>
     Public Sub LoadIni(ByVal path As String)
         Answers.Enqueue(Sub(browse)
