@@ -62,6 +62,7 @@ Partial Class Form_BROWSEINI
         '
         'Cancel_Button
         '
+        Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Cancel_Button.Location = New System.Drawing.Point(380, 66)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(75, 25)

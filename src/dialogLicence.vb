@@ -12,9 +12,4 @@ Partial Public Class dialogLicence
             MessageBox.Show("ライセンスキーが認証されませんでした。", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-
-    Private Sub Cancel_Button_Click(sender As System.Object, e As System.EventArgs) Handles Cancel_Button.Click
-        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Close()
-    End Sub
 End Class
