@@ -18,6 +18,8 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
     Private m_timer As New CFviTimeCounter
     ''' <summary>ローカルメモリのイメージインデックス</summary>
     Private m_intBufImgIndex As Integer
+    ''' <summary>最後にロックした画像枚数</summary>
+    Private m_intLockImgNum As Integer
     ''' <summary>関数からの返り値（error code）</summary>
     Private intErr As Integer
     ''' <summary>ini ファイルパス</summary>
@@ -328,6 +330,9 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
             m_image_CH1.Clear()
             m_image_CH0BIN.Clear()
             m_image_CH1BIN.Clear()
+            ' The arrows step within this count from frame 0, which the views show after the lock.
+            m_intLockImgNum = LockImgNum
+            TextBoxBufImgIndex.Text = "0"
 
             'ロックするグレー画像0ch枚数のローカルメモリを生成する
             If CheckBoxCH0Gray.Checked Then
@@ -432,7 +437,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
         ' Steps back with wrap: from 0 it goes to LockImgNum - 1, and the second check keeps 0 if
         ' that count is under 1. The box text is converted to a number for the arithmetic.
         m_intBufImgIndex = CInt(TextBoxBufImgIndex.Text - 1)
-        Dim intCntLocalIdx As Integer = CInt(NumericUpDownLockImgNum.Value)
+        Dim intCntLocalIdx As Integer = m_intLockImgNum
         If m_intBufImgIndex < 0 Then m_intBufImgIndex = intCntLocalIdx - 1
         If m_intBufImgIndex < 0 Then m_intBufImgIndex = 0
         TextBoxBufImgIndex.Text = m_intBufImgIndex.ToString
@@ -457,10 +462,10 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
 
     ''' <summary>ローカルメモリのイメージインデックスを進む（テキスト）</summary>
     Private Sub ButtonRight_Click(sender As System.Object, e As System.EventArgs) Handles ButtonRight.Click
-        ' Steps forward, wrapping to 0 at the lock image count. The bound comes from
-        ' NumericUpDownLockImgNum, not the list sizes.
+        ' Steps forward, wrapping to 0 at the count of the last lock, not the current
+        ' NumericUpDownLockImgNum value, which a single grab or a later change may not match.
         m_intBufImgIndex = CInt(TextBoxBufImgIndex.Text + 1)
-        Dim intCntLocalIdx As Integer = CInt(NumericUpDownLockImgNum.Value)
+        Dim intCntLocalIdx As Integer = m_intLockImgNum
         If m_intBufImgIndex >= intCntLocalIdx Then m_intBufImgIndex = 0
         TextBoxBufImgIndex.Text = m_intBufImgIndex.ToString
         If m_image_CH0.Count > 0 Then

@@ -99,6 +99,13 @@ Public Class CaptureTests
             Assert.Equal("2", index.Text)
             Assert.Same(shown(1), view.Image)
             Assert.Equal(3, shown.Distinct().Count())
+
+            ' A single grab locks one frame even with the lock count at 3.
+            window.Click("ButtonGrabOne")
+            For Each arrow As String In {"ButtonLeft", "ButtonRight", "ButtonRight"}
+                window.Click(arrow)
+                Assert.Equal("0", index.Text)
+            Next
         End Using
     End Sub
 
