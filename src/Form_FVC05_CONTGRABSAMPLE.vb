@@ -38,7 +38,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
     ''' <summary>
     ''' Library set-up runs here, before the device calls made later from Shown.
     ''' </summary>
-    Private Sub FormMainLoad(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub formMain_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         'FVIL ライブラリの初期化
         FVIL._SetUp.InitVisionLibrary()
         'フラグ初期化
@@ -73,7 +73,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
     ''' Order matters: capture is stopped, then the lock released, then the device closed.
     ''' m_flgVideoOpened guards Close, so closing before any ini file was loaded skips it.
     ''' </summary>
-    Private Sub FormMainFormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub formMain_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             'フリーラン中なら停止する
             If m_video.ContinuousGrab.IsMemoryLocked Then
@@ -231,7 +231,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
     ''' <summary>
     ''' タイマーInterval ミリ秒ごとに発生するイベント
     ''' </summary>
-    Private Sub Timer1Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         ' Stopped on entry so a slow tick cannot overlap the next one; it is restarted below only
         ' while the run should continue.
         Timer1.Stop()
@@ -672,7 +672,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
         CFviImageViewCH1BIN.Refresh()
     End Sub
 
-    Private Sub CheckBoxAScope_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxAscope.CheckedChanged
+    Private Sub CheckBoxAscope_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxAscope.CheckedChanged
         'Ascope表示の可否
         If CheckBoxAscope.CheckState Then
             CFviImageViewCH0.Display.OverlayAscope.Enable = True
