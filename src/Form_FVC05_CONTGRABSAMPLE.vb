@@ -97,7 +97,6 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
     ''' reopened with the new file.
     ''' </summary>
     Private Sub fnSetIniFile()
-        Dim frm As New Form_BROWSEINI
         'ini ファイルパス選択ダイアログ
         m_strIniFilePath = ""
         If Form_BROWSEINI.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -153,8 +152,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
             End If
             fnSetBufConfig()
             '１枚キャプチャメモリロックする
-            Dim booRet As Boolean = fnMemLock(1)
-            If Not booRet Then
+            If Not fnMemLock(1) Then
                 fnStopFreerun()
                 Return
             End If
@@ -204,8 +202,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
                 End If
                 fnSetBufConfig()
                 'NumericUpDownLockImgNum.Value分の１枚キャプチャメモリロックする
-                Dim booRet As Boolean = fnMemLock(NumericUpDownLockImgNum.Value)
-                If Not booRet Then
+                If Not fnMemLock(NumericUpDownLockImgNum.Value) Then
                     fnStopFreerun()
                     Return
                 End If
@@ -300,7 +297,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
     Private Sub fnSetBufConfig()
         Dim result As CFviFBufConfigNum
 
-        result.Channel = CType(0, UInteger)     'ビデオチャンネルを設定する。０：CH0 と CH1 他：CH0 のみ設定する。
+        result.Channel = 0     'ビデオチャンネルを設定する。０：CH0 と CH1 他：CH0 のみ設定する。
 
         result.Num = NumericUpDownBufConfigNum.Value
         If CheckBoxCH0Gray.Checked Then
@@ -437,8 +434,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
         ' Steps back with wrap: from 0 it goes to LockImgNum - 1, and the second check keeps 0 if
         ' that count is under 1. The box text is converted to a number for the arithmetic.
         m_intBufImgIndex = CInt(TextBoxBufImgIndex.Text - 1)
-        Dim intCntLocalIdx As Integer = m_intLockImgNum
-        If m_intBufImgIndex < 0 Then m_intBufImgIndex = intCntLocalIdx - 1
+        If m_intBufImgIndex < 0 Then m_intBufImgIndex = m_intLockImgNum - 1
         If m_intBufImgIndex < 0 Then m_intBufImgIndex = 0
         TextBoxBufImgIndex.Text = m_intBufImgIndex.ToString
         ' An empty list means the channel was not locked, so its view is left unchanged.
@@ -465,8 +461,7 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
         ' Steps forward, wrapping to 0 at the count of the last lock, not the current
         ' NumericUpDownLockImgNum value, which a single grab or a later change may not match.
         m_intBufImgIndex = CInt(TextBoxBufImgIndex.Text + 1)
-        Dim intCntLocalIdx As Integer = m_intLockImgNum
-        If m_intBufImgIndex >= intCntLocalIdx Then m_intBufImgIndex = 0
+        If m_intBufImgIndex >= m_intLockImgNum Then m_intBufImgIndex = 0
         TextBoxBufImgIndex.Text = m_intBufImgIndex.ToString
         If m_image_CH0.Count > 0 Then
             CFviImageViewCH0.Image = m_image_CH0(TextBoxBufImgIndex.Text)
@@ -743,10 +738,10 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
         Dim binImageBytes As Integer = CInt(imageBytes / 8)
 
         'チャンネル画像、或いは二値化画像のどちらも未設定の時
-        If (CheckBoxCH0Gray.Checked = False And _
+        If CheckBoxCH0Gray.Checked = False And _
              CheckBoxCH1Gray.Checked = False And _
              CheckBoxCH0Bin.Checked = False And _
-             CheckBoxCH1Bin.Checked = False) = True Then
+             CheckBoxCH1Bin.Checked = False Then
             ' With no channel selected nothing is sized, and the division below is skipped.
             TextBoxMaxImgNum.Text = "0"
             NumericUpDownBufConfigNum.Value = 0
@@ -775,9 +770,9 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
             For i = result To 0 Step -1
                 '入力枚数より生成されるロカールメモリIndex
                 If CBool((i * imageBytes) And LOCAL_BUFFER_MASK) Then
-                    tmp = CInt((i * imageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY)
+                    tmp = (i * imageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY
                 Else
-                    tmp = CInt(i * imageBytes)
+                    tmp = i * imageBytes
                 End If
 
                 'ローカルメモリ計算
@@ -786,9 +781,9 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
 
                 'ロカールメモリBinに必要なサイズを計算
                 If CBool((i * binImageBytes) And LOCAL_BUFFER_MASK) Then
-                    tmp = CInt((i * binImageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY)
+                    tmp = (i * binImageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY
                 Else
-                    tmp = CInt(i * binImageBytes)
+                    tmp = i * binImageBytes
                 End If
 
                 'ローカルメモリBin計算
