@@ -748,12 +748,12 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
         Else
             ' 全体の計算するイメージサイズ=単位イメージSize * 入力チャンネル数
             Dim bytesImageSize As Integer = 0
-            ' CH0 CH1 BIN0 BIN1のImageIndex
-            Dim imageIndex As Integer = 0
+            ' CH0 CH1 BIN0 BIN1に必要なローカルメモリの合計
+            Dim requiredBytes As Integer = 0
             ' 計算結果を格納する変数です
             Dim result As Integer = 0
-            ' 一時保存変数
-            Dim tmp As Integer = 0
+            ' 1チャンネル分の領域サイズ（境界に切り上げ）
+            Dim regionBytes As Integer = 0
 
             ' 全体の計算するイメージサイズ=単位イメージSize * 入力チャンネル数
             If CheckBoxCH0Gray.Checked Then bytesImageSize += imageBytes
@@ -770,34 +770,34 @@ Partial Public Class Form_FVC05_CONTGRABSAMPLE
             For i = result To 0 Step -1
                 '入力枚数より生成されるロカールメモリIndex
                 If CBool((i * imageBytes) And LOCAL_BUFFER_MASK) Then
-                    tmp = (i * imageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY
+                    regionBytes = (i * imageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY
                 Else
-                    tmp = i * imageBytes
+                    regionBytes = i * imageBytes
                 End If
 
                 'ローカルメモリ計算
-                If CheckBoxCH0Gray.Checked Then imageIndex += tmp
-                If CheckBoxCH1Gray.Checked Then imageIndex += tmp
+                If CheckBoxCH0Gray.Checked Then requiredBytes += regionBytes
+                If CheckBoxCH1Gray.Checked Then requiredBytes += regionBytes
 
                 'ロカールメモリBinに必要なサイズを計算
                 If CBool((i * binImageBytes) And LOCAL_BUFFER_MASK) Then
-                    tmp = (i * binImageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY
+                    regionBytes = (i * binImageBytes And (Not LOCAL_BUFFER_MASK)) + LOCAL_BUFFER_BOUNDARY
                 Else
-                    tmp = i * binImageBytes
+                    regionBytes = i * binImageBytes
                 End If
 
                 'ローカルメモリBin計算
-                If CheckBoxCH0Bin.Checked Then imageIndex += tmp
-                If CheckBoxCH1Bin.Checked Then imageIndex += tmp
+                If CheckBoxCH0Bin.Checked Then requiredBytes += regionBytes
+                If CheckBoxCH1Bin.Checked Then requiredBytes += regionBytes
 
                 ' i = 0 always fits, so the loop always exits here with result set no higher than
                 ' the division estimate.
-                If imageIndex <= FVC05_LOCALMEM_SIZE Then
+                If requiredBytes <= FVC05_LOCALMEM_SIZE Then
                     result = i
                     Exit For
                 Else
                     ' Reset so the next, smaller i sums its regions from zero.
-                    imageIndex = 0
+                    requiredBytes = 0
                 End If
             Next
 
